@@ -14,15 +14,16 @@ Public Class FormTests
         Global.VFD2002E.My.MySettings.Default.iniComPort = ""
         Global.VFD2002E.My.MySettings.Default.Save()
         Form.Show()
-        Form.ComboBox1.SelectedItem = Port
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Dispose()
     End Sub
 
-    ' Clicks the button and checks what reaches the display's log, read in code page 932.
+    ' Chooses the display's port, clicks the button and checks what reaches the display's log,
+    ' read in code page 932.
     Private Sub AssertSent(ByVal expected As String, ByVal button As Button)
+        Form.ComboBox1.SelectedItem = Port
         Dim cp932 As Encoding = Encoding.GetEncoding(932)
         Dim start As Integer = CInt(New FileInfo(LogPath).Length)
         button.PerformClick()
@@ -43,6 +44,7 @@ Public Class FormTests
 
     <Fact()> _
     Public Sub ChosenPortIsTakenAndSaved()
+        Form.ComboBox1.SelectedItem = Port
         Assert.Equal(Port, Form.SerialPort1.PortName)
         Global.VFD2002E.My.MySettings.Default.Reload()
         Assert.Equal(Port, Global.VFD2002E.My.MySettings.Default.iniComPort)
