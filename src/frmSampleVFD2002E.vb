@@ -4,7 +4,7 @@ Partial Public Class frmSampleVFD2002E
     Private MsgCount As Integer = 0
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim f As Boolean = False
+        Dim found As Boolean = False
         ' Normalised before comparing, and an empty setting never matches, so the first port is
         ' chosen.
         Dim iniComPort As String = My.Settings.iniComPort.Trim().ToUpper()
@@ -13,12 +13,12 @@ Partial Public Class frmSampleVFD2002E
             ComboBox1.Items.Add(s)
 
             If iniComPort.Length > 0 AndAlso s = iniComPort Then
-                f = True
+                found = True
             End If
         Next
 
         ' フラグオンならiniのCOMポートを選択、なければ先頭選択
-        If f = True Then
+        If found = True Then
             SerialPort1.PortName = iniComPort
             ComboBox1.Text = iniComPort
         Else
